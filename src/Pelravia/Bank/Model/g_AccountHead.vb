@@ -1,0 +1,4 @@
+Namespace Pelravia.Bank.Model
+    Public Class g_AccountHead
+    End Class
+End Namespace

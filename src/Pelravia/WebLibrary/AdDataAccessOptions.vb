@@ -1,0 +1,4 @@
+Namespace Pelravia.WebLibrary
+    Public Class AdDataAccessOptions
+    End Class
+End Namespace
