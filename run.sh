@@ -6,6 +6,7 @@ cd "$(dirname "$0")"
 root=$PWD
 web_port=8480
 fastcgi_port=8482
+service_url=http://127.0.0.1:8481/WsHelpDesk/  # the BaseAddress setting of stubs/WsHelpDesk/App.config
 run=$root/.run
 mkdir -p "$run"
 
@@ -48,7 +49,8 @@ nginx -c "$run/nginx.conf" -p "$run"
 
 url=http://127.0.0.1:$web_port
 for _ in $(seq 60); do
-    curl -s -o /dev/null "$url/web.config" && break
+    curl -s -o /dev/null "${service_url}AppGlobal.svc" &&
+        curl -sf -o /dev/null "$url/App_Themes/bank_theme1/bank_theme1.css" && break
     sleep 1
 done
 
