@@ -2,7 +2,6 @@ Namespace Pelravia.Bank.Model
     ''' <summary>
     ''' The signed-in login.
     ''' </summary>
-    <Serializable()>
     Public Class g_Login
         Public Property UserId As Integer
     End Class
