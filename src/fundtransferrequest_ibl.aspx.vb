@@ -251,6 +251,7 @@ Partial Class FundTransferRequest_IBL
         Try
             uxToAccountInfo.Text = ""
             uxGoIntraCurrency.Text = ""
+            uxSubmit.Enabled = False
 
             If Not String.IsNullOrEmpty(uxBenAccNo.Text.Trim) Then
 
@@ -282,7 +283,7 @@ Partial Class FundTransferRequest_IBL
                 End If
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         Finally
             pxyClient.Close()
             ds = Nothing
@@ -317,7 +318,7 @@ Partial Class FundTransferRequest_IBL
             End If
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 

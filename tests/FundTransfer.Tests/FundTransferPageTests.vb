@@ -135,13 +135,17 @@ Public Class FundTransferPageTests
         page.SwitchTo(1)
         page.Click("uxGoToAc", ("uxBenAccNo", "001100001001"))
         Assert.Equal({"Same Account is invalid for Fund Transfer"}, page.Alerts())
-        page.Click("uxGoToAc", ("uxBenAccNo", "001200002003"))
-        Assert.Equal("", page.Text("uxToAccountInfo"))
-        Assert.False(page.Enabled("uxSubmit"))
         page.Click("uxGoToAc", ("uxBenAccNo", "001200002002"))
         Assert.Equal("Ravi Kulkarni (Branch: Andheri)", page.Text("uxToAccountInfo"))
         Assert.Equal("INR", page.Text("uxGoIntraCurrency"))
         Assert.True(page.Enabled("uxSubmit"))
+        page.Click("uxGoToAc", ("uxBenAccNo", "001200002003"))
+        Assert.Equal({"Invalid type of account."}, page.Alerts())
+        Assert.Equal("", page.Text("uxToAccountInfo"))
+        Assert.False(page.Enabled("uxSubmit"))
+        page.Click("uxGoToAc", ("uxBenAccNo", "001200009999"))
+        Assert.Single(page.Alerts())
+        Assert.False(page.Enabled("uxSubmit"))
     End Sub
 
     <Fact>
@@ -149,7 +153,9 @@ Public Class FundTransferPageTests
         Dim amount As String = NewAmount()
         page.SwitchTo(1)
         page.Click("uxGoToAc", ("uxBenAccNo", "001100002001"))
-        page.Click("uxSubmit", ("uxAmount", amount), ("uxRemarks", "rent"))
+        page.Click("uxSubmit", ("uxAmount", "10..5"), ("uxRemarks", "rent"))
+        Assert.Single(page.Alerts())
+        page.Click("uxSubmit", ("uxAmount", amount))
         Dim saved As XElement = SavedRequest(Assert.Single(page.Alerts()))
         Assert.Equal({"1001", "001100002001", amount, "rent", "11", "11"},
                      {saved.@AccountId, saved.@BeneficiaryAccountNumber, saved.@Amount, saved.@RequestDetails, saved.@FromOrgElementId, saved.@ToOrgElementId})
