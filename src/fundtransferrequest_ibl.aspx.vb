@@ -42,6 +42,7 @@ Partial Class FundTransferRequest_IBL
                 Dim OrgelementID As Integer = 0
                 Dim ds_check As DataSet
                 ds_check = proxy.getFeature("IFSC_SEARCH_REQUIRED")
+                proxy.Close()
                 If ds_check Is Nothing = False AndAlso ds_check.Tables.Count > 0 AndAlso ds_check.Tables(0).Rows.Count > 0 Then
 
                     If Val(ds_check.Tables(0).Rows(0).Item(0).ToString()) = 1 Then
@@ -70,6 +71,7 @@ Partial Class FundTransferRequest_IBL
         Dim wsAuthentication As New TrustBank.WsHelpDesk.Proxy.AuthenticationClient
         Dim accounts As DataSet
         accounts = wsAuthentication.GetHdAccountsAndMenus(Pelravia.Bank.SessionHelper.User.UserId, Session("ParentLoginId"))
+        wsAuthentication.Close()
         uxFundTransferGrid.DataSource = accounts.Tables("Account")
         uxFundTransferGrid.DataBind()
         Dim RadioButton As RadioButton
@@ -102,18 +104,18 @@ Partial Class FundTransferRequest_IBL
                 Dim clientProxy As TrustBank.WsHelpDesk.Proxy.ClientClient
                 clientProxy = New TrustBank.WsHelpDesk.Proxy.ClientClient()
                 dsAccDet = clientProxy.GetAccountDetails(OrgelementId, hidgridaccountId.Value)
+                clientProxy.Close()
 
                 Currencycode = dsAccDet.Tables(0).Rows(0).Item("CurrencyCode").ToString
                 Session.Add("FromOrgElementId", dsAccDet.Tables(0).Rows(0).Item("OrgElementId").ToString)
-                clientProxy.Close()
                 dsAcc = CType(Session("HelpDesk_AccountList"), DataSet)
                 For Each dr As DataRow In dsAcc.Tables("account").Rows
                     If CType(dr("accountid"), Integer) = CType(hidgridaccountId.Value, Integer) Then
                         uxAccountNumber.Text = dr("AccountNumberWithHead")
                         uxfromAccNo.Text = dr("FullAccountNumber")
-                        uxInterCurrency.Text = CType((CType(dsAccDet.Tables(0).Rows(0).Item("Balance"), Double)).ToString("F2") & " " & IIf(Val(CType(dsAccDet.Tables(0).Rows(0).Item("Balance"), Object)) > 0, "Cr", "Dr") & " " & Currencycode, String)
+                        uxInterCurrency.Text = CType(Math.Abs(CType(dsAccDet.Tables(0).Rows(0).Item("Balance"), Double)).ToString("F2") & " " & IIf(Val(CType(dsAccDet.Tables(0).Rows(0).Item("Balance"), Object)) > 0, "Cr", "Dr") & " " & Currencycode, String)
                         uxInterAccNo.Text = dr("AccountNumberWithHead")
-                        uxIntraCurrency.Text = CType((CType(dsAccDet.Tables(0).Rows(0).Item("Balance"), Double)).ToString("F2") & " " & IIf(Val(CType(dsAccDet.Tables(0).Rows(0).Item("Balance"), Object)) > 0, "Cr", "Dr") & " " & Currencycode, String)
+                        uxIntraCurrency.Text = CType(Math.Abs(CType(dsAccDet.Tables(0).Rows(0).Item("Balance"), Double)).ToString("F2") & " " & IIf(Val(CType(dsAccDet.Tables(0).Rows(0).Item("Balance"), Object)) > 0, "Cr", "Dr") & " " & Currencycode, String)
                         Exit For
                     End If
                 Next
@@ -224,7 +226,7 @@ Partial Class FundTransferRequest_IBL
                 LoadDetails()
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
@@ -233,6 +235,7 @@ Partial Class FundTransferRequest_IBL
             Dim DtBank As DataSet
             Dim pxyRequest As New TrustBank.WsHelpDesk.Proxy.RequestClient
             DtBank = pxyRequest.BindBank_FT(Pelravia.Bank.SessionHelper.SelectedAccountOrgElementId)
+            pxyRequest.Close()
             uxBank.DataSource = DtBank
             uxBank.DataBind()
         Catch ex As Exception
@@ -308,6 +311,7 @@ Partial Class FundTransferRequest_IBL
             Dim Value As Integer
             pxyRequest = New TrustBank.WsHelpDesk.Proxy.RequestClient
             Value = pxyRequest.SaveIntraBankFundTransfer(Me.ViewState("AccountId"), Pelravia.Bank.SessionHelper.User.UserId, OrgelementId, eRequestStatus.FundTransfer_Pending, eRequestType.FundTransfer, eFundTransferType.IntranetBank_FundTransfer, uxBenAccNo.Text, uxAmount.Text, uxRemarks.Text, uxAccountNumber.Text, Session("FromOrgElementId"), Session("ToOrgElementId"))
+            pxyRequest.Close()
             If (Value > 0) Then
                 MessageBox.Show(String.Format("Intra Bank Fund Transfer request submitted successfully and your Request ID is [ {0} ]", Value.ToString()))
 
@@ -361,6 +365,7 @@ Partial Class FundTransferRequest_IBL
 
                 Value = pxyRequest.SaveInterBankFundTransfer(Me.ViewState("AccountId"), Pelravia.Bank.SessionHelper.User.UserId, OrgelementId, eRequestStatus.FundTransfer_Pending, eRequestType.FundTransfer, eFundTransferType.InterBank_FundTransfer, uxBank.SelectedValue, uxBrDD.SelectedValue, uxInterBenAccNo.Text, uxInterAmount.Text, uxInterRemark.Text, uxAccountNumber.Text, Session("FromOrgElementId"), uxBank.SelectedItem.ToString(), uxBrDD.SelectedItem.ToString())
             End If
+            pxyRequest.Close()
             If (Value > 0) Then
                 MessageBox.Show(String.Format("Inter Bank Fund Transfer request submitted successfully and your Request ID is [ {0} ]", Value.ToString()))
                 PageHelper.ResetControls(eControlState.Reset, uxInterAccNo, uxBank, uxBrDD, uxInterBenAccNo, uxInterAmount, uxInterRemark, uxInterCurrency)
@@ -405,7 +410,7 @@ Partial Class FundTransferRequest_IBL
                 MessageBox.Show("Select Branch Name", MessageBox.eMessageType.Warning)
                 bRes = False
                 Return bRes
-            ElseIf uxtxtIFSC.Text = String.Empty AndAlso uxWithIFSC.Visible AndAlso uxlblIFSC.Text = String.Empty Then
+            ElseIf (uxtxtIFSC.Text = String.Empty OrElse uxlblIFSC.Text = String.Empty) AndAlso uxWithIFSC.Visible Then
                 MessageBox.Show("Select IFSC Code", MessageBox.eMessageType.Warning)
                 bRes = False
                 Return bRes

@@ -35,6 +35,7 @@ Public Class IfscModeTests
         Assert.Equal({"Select IFSC Code"}, page.Alerts())
         Dim amount As String = NewAmount()
         Dim request = {("uxtxtIFSC", "MRDN0000201"), ("uxInterBenAccNo", "990011|22"), ("uxInterAmount", amount), ("uxInterRemark", "dues | @p_IFSCCode : XX")}
+        page.Click("uxGoIFSC", ("uxtxtIFSC", "MRDN0000201"))
         page.Click("uxSaveInter", request)
         Dim saved As XElement = SavedRequest(Assert.Single(page.Alerts()))
         Assert.Equal({"1001", "MRDN0000201", "990011 22", amount, "dues   @p_IFSCCode : XX", "701"},
