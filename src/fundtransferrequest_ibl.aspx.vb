@@ -33,13 +33,10 @@ Partial Class FundTransferRequest_IBL
             If Not IsPostBack Then
                 Session.Add("IFSC_SEARCH_REQUIRED", False)
                 If Session("HelpDesk_AccountList") IsNot Nothing Then
-                    Dim ds = New DataSet
-                    ds = CType(Session("HelpDesk_AccountList"), DataSet)
                     BindAccountGrid()
                 End If
                 uxMultiview.SetActiveView(uxViewInterbank)
                 Dim proxy As New TrustBank.WsHelpDesk.Proxy.AppGlobalClient
-                Dim OrgelementID As Integer = 0
                 Dim ds_check As DataSet
                 ds_check = proxy.getFeature("IFSC_SEARCH_REQUIRED")
                 proxy.Close()
@@ -80,11 +77,8 @@ Partial Class FundTransferRequest_IBL
     End Sub
 
     Private Sub LoadDetails()
-        Dim list As New List(Of Pelravia.Bank.Model.g_AccountHead)
         Dim dsAcc As New DataSet
         Dim dsAccDet As New DataSet
-        Dim ClosingBalance As Double
-        Dim AccountId As Integer
         Dim Currencycode As String
         Dim OrgelementId As Integer
 
@@ -147,7 +141,6 @@ Partial Class FundTransferRequest_IBL
     Private Sub BindBranches(ByVal Bankid As Integer)
         Dim DtBranches As DataSet
         Dim pxyRequest As TrustBank.WsHelpDesk.Proxy.RequestClient
-        Dim AdDA As New AdDataAccessOptions
         Dim OrgelementId As Integer
         Try
             For r As Integer = 0 To uxFundTransferGrid.Rows.Count - 1

@@ -1,4 +1,0 @@
-Namespace Pelravia.Bank.Model
-    Public Class g_AccountHead
-    End Class
-End Namespace

@@ -1,4 +1,0 @@
-Namespace Pelravia.WebLibrary
-    Public Class AdDataAccessOptions
-    End Class
-End Namespace
