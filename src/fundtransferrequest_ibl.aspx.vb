@@ -40,7 +40,7 @@ Partial Class FundTransferRequest_IBL
                 Dim ds_check As DataSet
                 ds_check = proxy.getFeature("IFSC_SEARCH_REQUIRED")
                 proxy.Close()
-                If ds_check Is Nothing = False AndAlso ds_check.Tables.Count > 0 AndAlso ds_check.Tables(0).Rows.Count > 0 Then
+                If ds_check IsNot Nothing AndAlso ds_check.Tables.Count > 0 AndAlso ds_check.Tables(0).Rows.Count > 0 Then
 
                     If Val(ds_check.Tables(0).Rows(0).Item(0).ToString()) = 1 Then
                         uxWithoutIFSC.Visible = False
@@ -77,8 +77,8 @@ Partial Class FundTransferRequest_IBL
     End Sub
 
     Private Sub LoadDetails()
-        Dim dsAcc As New DataSet
-        Dim dsAccDet As New DataSet
+        Dim dsAcc As DataSet
+        Dim dsAccDet As DataSet
         Dim Currencycode As String
         Dim OrgelementId As Integer
 
@@ -89,11 +89,11 @@ Partial Class FundTransferRequest_IBL
         For r As Integer = 0 To uxFundTransferGrid.Rows.Count - 1
             gridselect = CType(uxFundTransferGrid.Rows.Item(r).Cells(0).FindControl("uxselectrdo"), RadioButton)
             hidgridaccountId = CType(uxFundTransferGrid.Rows.Item(r).Cells(0).FindControl("hidgridaccountId"), HiddenField)
-            OrgelementId = Convert.ToInt64(Convert.ToInt32(uxFundTransferGrid.DataKeys(r)("OrgElementId")))
+            OrgelementId = Convert.ToInt32(uxFundTransferGrid.DataKeys(r)("OrgElementId"))
             If gridselect.Checked = True Then
                 uxHideBalanceDet_Click(Nothing, Nothing)
                 uxHideBalIntra_Click(Nothing, Nothing)
-                Me.ViewState("AccountId") = DirectCast(uxFundTransferGrid.Rows(r).Cells(0).FindControl("hidgridaccountId"), System.Web.UI.WebControls.HiddenField).Value
+                Me.ViewState("AccountId") = hidgridaccountId.Value
 
                 Dim clientProxy As TrustBank.WsHelpDesk.Proxy.ClientClient
                 clientProxy = New TrustBank.WsHelpDesk.Proxy.ClientClient()
@@ -107,9 +107,9 @@ Partial Class FundTransferRequest_IBL
                     If CType(dr("accountid"), Integer) = CType(hidgridaccountId.Value, Integer) Then
                         uxAccountNumber.Text = dr("AccountNumberWithHead")
                         uxfromAccNo.Text = dr("FullAccountNumber")
-                        uxInterCurrency.Text = CType(Math.Abs(CType(dsAccDet.Tables(0).Rows(0).Item("Balance"), Double)).ToString("F2") & " " & IIf(Val(CType(dsAccDet.Tables(0).Rows(0).Item("Balance"), Object)) > 0, "Cr", "Dr") & " " & Currencycode, String)
+                        uxInterCurrency.Text = Math.Abs(CType(dsAccDet.Tables(0).Rows(0).Item("Balance"), Double)).ToString("F2") & " " & IIf(Val(dsAccDet.Tables(0).Rows(0).Item("Balance")) > 0, "Cr", "Dr") & " " & Currencycode
                         uxInterAccNo.Text = dr("AccountNumberWithHead")
-                        uxIntraCurrency.Text = CType(Math.Abs(CType(dsAccDet.Tables(0).Rows(0).Item("Balance"), Double)).ToString("F2") & " " & IIf(Val(CType(dsAccDet.Tables(0).Rows(0).Item("Balance"), Object)) > 0, "Cr", "Dr") & " " & Currencycode, String)
+                        uxIntraCurrency.Text = Math.Abs(CType(dsAccDet.Tables(0).Rows(0).Item("Balance"), Double)).ToString("F2") & " " & IIf(Val(dsAccDet.Tables(0).Rows(0).Item("Balance")) > 0, "Cr", "Dr") & " " & Currencycode
                         Exit For
                     End If
                 Next
@@ -148,7 +148,7 @@ Partial Class FundTransferRequest_IBL
                 Dim rdo As RadioButton
                 rdo = CType(uxFundTransferGrid.Rows.Item(r).Cells(0).FindControl("uxselectrdo"), RadioButton)
                 If rdo.Checked = True Then
-                    OrgelementId = Convert.ToInt64(Convert.ToInt32(uxFundTransferGrid.DataKeys(r)("OrgElementId")))
+                    OrgelementId = Convert.ToInt32(uxFundTransferGrid.DataKeys(r)("OrgElementId"))
                 End If
             Next
             pxyRequest = New TrustBank.WsHelpDesk.Proxy.RequestClient
@@ -298,7 +298,7 @@ Partial Class FundTransferRequest_IBL
                 Dim rdo As RadioButton
                 rdo = CType(uxFundTransferGrid.Rows.Item(r).Cells(0).FindControl("uxselectrdo"), RadioButton)
                 If rdo.Checked = True Then
-                    OrgelementId = Convert.ToInt64(Convert.ToInt32(uxFundTransferGrid.DataKeys(r)("OrgElementId")))
+                    OrgelementId = Convert.ToInt32(uxFundTransferGrid.DataKeys(r)("OrgElementId"))
                 End If
             Next
             Dim Value As Integer
@@ -331,7 +331,7 @@ Partial Class FundTransferRequest_IBL
                 Dim rdo As RadioButton
                 rdo = CType(uxFundTransferGrid.Rows.Item(r).Cells(0).FindControl("uxselectrdo"), RadioButton)
                 If rdo.Checked = True Then
-                    OrgelementId = Convert.ToInt64(Convert.ToInt32(uxFundTransferGrid.DataKeys(r)("OrgElementId")))
+                    OrgelementId = Convert.ToInt32(uxFundTransferGrid.DataKeys(r)("OrgElementId"))
                 End If
             Next
             Dim Value As Integer
