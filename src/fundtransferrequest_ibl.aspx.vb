@@ -9,7 +9,7 @@ Partial Class FundTransferRequest_IBL
 #Region "---- Enumeration ----"
     Private Enum eFundTransferType
         InterBank_FundTransfer = 0
-        IntranetBank_FundTransfer = 1
+        IntraBank_FundTransfer = 1
     End Enum
     ''' <summary>
     ''' Enum for Request Status
@@ -303,7 +303,7 @@ Partial Class FundTransferRequest_IBL
             Next
             Dim Value As Integer
             pxyRequest = New TrustBank.WsHelpDesk.Proxy.RequestClient
-            Value = pxyRequest.SaveIntraBankFundTransfer(Me.ViewState("AccountId"), Pelravia.Bank.SessionHelper.User.UserId, OrgelementId, eRequestStatus.FundTransfer_Pending, eRequestType.FundTransfer, eFundTransferType.IntranetBank_FundTransfer, uxBenAccNo.Text, uxAmount.Text, uxRemarks.Text, uxAccountNumber.Text, Session("FromOrgElementId"), Session("ToOrgElementId"))
+            Value = pxyRequest.SaveIntraBankFundTransfer(Me.ViewState("AccountId"), Pelravia.Bank.SessionHelper.User.UserId, OrgelementId, eRequestStatus.FundTransfer_Pending, eRequestType.FundTransfer, eFundTransferType.IntraBank_FundTransfer, uxBenAccNo.Text, uxAmount.Text, uxRemarks.Text, uxAccountNumber.Text, Session("FromOrgElementId"), Session("ToOrgElementId"))
             pxyRequest.Close()
             If (Value > 0) Then
                 MessageBox.Show(String.Format("Intra Bank Fund Transfer request submitted successfully and your Request ID is [ {0} ]", Value.ToString()))
